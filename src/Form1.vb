@@ -81,6 +81,9 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
     Private Sub MostraElencoVoci()
         Voice = New SpVoice
         Dim Voice1 As ISpeechObjectToken

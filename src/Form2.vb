@@ -141,6 +141,17 @@ Partial Public Class Form2
         Me.Close()
     End Sub
 
+    'in Form2 = apre Google con il testo ripulito e la coppia di lingue, e ne rende l'indirizzo
+    Public Function openGoogle(ByVal strTesto As String, ByVal strLingua As String) As String
+        Dim IE As New InternetExplorer
+        Dim strURL As String
+        strURL = "http://translate.google.com/translate_t?langpair=" & strLingua & _
+                 "&text=" & Uri.EscapeDataString(RemoveCR(CleanString(strTesto)))
+        IE.Visible = True
+        IE.Navigate(strURL)
+        openGoogle = strURL
+    End Function
+
     'in Form2
     Public Function CleanString(ByVal strDirty As String) As String
         'clean : processo diagnostico di ricerca caratteri strani
