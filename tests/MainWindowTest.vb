@@ -25,7 +25,7 @@ Public MustInherit Class MainWindowTest
     End Property
 
     ''' <summary>
-    ''' Runs the action, closing each message box that it opens into Messages, and returns what
+    ''' Runs the action, closing each message box that it opens into Messages, and returns
     ''' the lines that the stand-ins wrote meanwhile.
     ''' </summary>
     Protected Function Run(ByVal action As Action) As String()
