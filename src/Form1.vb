@@ -49,8 +49,8 @@ Partial Public Class Form1
         For Each strfile In strFiles
 
             StrFiles1 = Path.GetExtension(strfile)
-            ' The comparison is case-sensitive, so files ending in ".TXT" are not listed.
-            If StrFiles1 = ".txt" Then
+            ' The comparison ignores case, so files ending in ".TXT" are listed too.
+            If LCase(StrFiles1) = ".txt" Then
                 ListBoxFile.Items.Add(Path.GetFileNameWithoutExtension(strfile))
             End If
         Next
@@ -69,14 +69,19 @@ Partial Public Class Form1
     Private Sub LeggiFile(ByVal NomeFile As String)
         Dim f As FileStream     'Files
         Dim b() As Byte     'Bytes
-        Dim str As System.Text.UTF7Encoding     'Encoding
+        Dim str As System.Text.Encoding     'Encoding
+        Dim n As Integer     'Bytes letti
+        Dim t As New MemoryStream     'Tutti i bytes del file
 
         f = File.OpenRead(NomeFile)
         ReDim b(200000)
-        str = New System.Text.UTF7Encoding
-        Do While f.Read(b, 0, b.Length) > 0
-            TextBox1.Text = str.GetString(b)
+        str = System.Text.Encoding.Default
+        n = f.Read(b, 0, b.Length)
+        Do While n > 0
+            t.Write(b, 0, n)
+            n = f.Read(b, 0, b.Length)
         Loop
+        TextBox1.Text = str.GetString(t.ToArray)
         f.Close()
 
     End Sub

@@ -49,13 +49,16 @@ Partial Public Class Form2
         ElseIf Form1.TextBox1.SelectedText <> "" And strTestoselLen < 1400 Then
             strTesto = openGoogle(strTestoSel, strLingua)
         ElseIf strTesto <> "" And Form1.TextBox1.SelectedText = "" Then
-            ' Here stslen is the length of the whole text, at most 1400.
-            MsgBox("La traduzione è limitata ai  " & stslen & " " & _
-                   "primi  caratteri" & Chr(10) & _
-                   "Puoi comunque incollare tutta la selezione (già memorizzata in" & _
-                   " Appunti di Windows)" & Chr(10) & _
-                   "direttamente in Google per chiederne poi la traduzione", _
-                   MsgBoxStyle.OkOnly, "Sintesi Vocale by Luca Verdi")
+            ' Here stslen is the length of the whole text, at most 1400; as for the selection, the
+            ' warning is shown only when the text reaches 1400 characters.
+            If stslen >= 1400 Then
+                MsgBox("La traduzione è limitata ai  " & stslen & " " & _
+                       "primi  caratteri" & Chr(10) & _
+                       "Puoi comunque incollare tutta la selezione (già memorizzata in" & _
+                       " Appunti di Windows)" & Chr(10) & _
+                       "direttamente in Google per chiederne poi la traduzione", _
+                       MsgBoxStyle.OkOnly, "Sintesi Vocale by Luca Verdi")
+            End If
 
             strTesto = openGoogle(strTesto, strLingua)
         Else

@@ -4,7 +4,7 @@ Public Class Form1Tests
     <Fact>
     Public Sub StartListsTheTxtFilesAndTheVoices()
         Assert.Equal("File *.txt presenti in " & Folder, Main.Label1.Text)
-        Assert.Equal({"quattro", "uno"}, Main.ListBoxFile.Items.Cast(Of String).OrderBy(Function(name) name))
+        Assert.Equal({"DUE", "lungo", "quattro", "uno"}, Main.ListBoxFile.Items.Cast(Of String).OrderBy(Function(name) name))
         Assert.Equal(New SpeechLib.SpVoice().GetVoices().Select(Function(voice) voice.GetDescription()), Main.ComboBoxVoci.Items.Cast(Of String))
         Assert.Equal(0, Main.ComboBoxVoci.SelectedIndex)
     End Sub
@@ -13,6 +13,8 @@ Public Class Form1Tests
     Public Sub ChoosingAFileCopiesItsTextIntoTheTextBox()
         Main.ListBoxFile.SelectedItem = "uno"
         Assert.Equal("Buongiorno a tutti" & vbCrLf & "seconda riga", Main.TextBox1.Text)
+        Main.ListBoxFile.SelectedItem = "lungo"
+        Assert.Equal(LongText, Main.TextBox1.Text)
     End Sub
 
     <Fact>

@@ -7,11 +7,14 @@ Public MustInherit Class MainWindowTest
 
     Protected ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Protected ReadOnly Messages As New List(Of String)
+    ' Longer than Form1's read buffer, in the system's code page.
+    Protected ReadOnly LongText As String = "1+1=2, perchè " & New String("x"c, 200000) & " fine"
 
     Protected Sub New()
         Directory.CreateDirectory(Folder)
         File.WriteAllText(Path.Combine(Folder, "uno.txt"), "Buongiorno a tutti" & vbCrLf & "seconda riga")
         File.WriteAllText(Path.Combine(Folder, "quattro.txt"), "")
+        File.WriteAllBytes(Path.Combine(Folder, "lungo.txt"), Text.Encoding.Default.GetBytes(LongText))
         File.WriteAllText(Path.Combine(Folder, "DUE.TXT"), "")
         File.WriteAllText(Path.Combine(Folder, "tre.doc"), "")
         Environment.CurrentDirectory = Folder
