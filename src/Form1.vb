@@ -41,16 +41,16 @@ Partial Public Class Form1
     Private Sub MostraListaDeiFile()
 
         Dim strFiles() As String = System.IO.Directory.GetFiles(CurDir())
-        Dim StrFiles1 As String
+        Dim strEstensione As String
         Dim strfile As String
 
         Me.ListBoxFile.Items.Clear()
 
         For Each strfile In strFiles
 
-            StrFiles1 = Path.GetExtension(strfile)
+            strEstensione = Path.GetExtension(strfile)
             ' The comparison ignores case, so files ending in ".TXT" are listed too.
-            If LCase(StrFiles1) = ".txt" Then
+            If LCase(strEstensione) = ".txt" Then
                 ListBoxFile.Items.Add(Path.GetFileNameWithoutExtension(strfile))
             End If
         Next
