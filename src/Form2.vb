@@ -161,7 +161,7 @@ Partial Public Class Form2
         'dovuti a programmi di scrittura come word
         Dim strClean As String
         Dim i As Integer
-        strClean = Replace(strDirty, "", "")
+        strClean = strDirty
         ' Control codes become spaces, but tab (9), LF (10) and CR (13) are kept.
         For i = 1 To 8
             strClean = Replace(strClean, Chr(i), " ")
